@@ -99,7 +99,10 @@ Option Strict Off
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ' Shows the favourites saved at the last exit, in their saved order.
+        For Each fav As String In My.Settings.favList
+            favList.Items.Add(fav)
+        Next
     End Sub
 
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -268,7 +271,11 @@ Option Strict Off
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ShowPrintDialog()
+    End Sub
 
+    Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ShowPrintPreviewDialog()
     End Sub
 
     ''' <summary>

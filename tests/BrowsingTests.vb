@@ -4,6 +4,7 @@
     Private form As Form1
 
     <SetUp()> Public Sub Open()
+        Global.Belledex.My.Settings.favList.Clear()
         form = OpenWindow()
     End Sub
 
@@ -75,7 +76,6 @@
     End Sub
 
     <Test()> Public Sub StarAddsTheFavouriteAndFavoritesDeleteRemovesIt()
-        Global.Belledex.My.Settings.favList.Clear()
         form.Button5.PerformClick()
         CollectionAssert.AreEqual({Home & "webnav2home.html"}, form.favList.Items)
         CollectionAssert.AreEqual({Home & "webnav2home.html"}, Global.Belledex.My.Settings.favList)
@@ -86,6 +86,17 @@
         form.DeleteToolStripMenuItem.PerformClick()
         Assert.IsEmpty(form.favList.Items)
         Assert.IsEmpty(Global.Belledex.My.Settings.favList)
+    End Sub
+
+    <Test()> Public Sub FavouritesSavedAsTheProgramSavesThemShowAtTheNextStart()
+        form.AddToolStripMenuItem.PerformClick()
+        Visit("music.html", "Belledex Music")
+        form.AddToolStripMenuItem.PerformClick()
+        Global.Belledex.My.Settings.Save()
+        form.Close()
+        Global.Belledex.My.Settings.Reload()
+        form = OpenWindow()
+        CollectionAssert.AreEqual({Home & "webnav2home.html", Home & "music.html"}, form.favList.Items)
     End Sub
 
     <Test()> Public Sub WeatherButtonOpensItsPageInANewTab()
