@@ -9,8 +9,7 @@
         Try
             Assert.AreEqual(1, form.TabControl1.TabPages.Count)
             Assert.AreEqual("New Page", form.TabControl1.SelectedTab.Text)
-            Dim browser As WebBrowser = CType(form.TabControl1.SelectedTab.Controls(0), WebBrowser)
-            Assert.AreEqual(DockStyle.Fill, browser.Dock)
+            Assert.AreEqual(DockStyle.Fill, Browser(form).Dock)
         Finally
             form.Close()
         End Try
