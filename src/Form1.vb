@@ -18,19 +18,20 @@ Option Strict Off
     ''' and AddressOf picks this one by its event arguments.
     ''' </summary>
     Private Sub Loading(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
-        ' Maximum is set before Value so the new Value is checked against the current range.
+        ' Maximum is set before Value so the new Value is kept within the current range. A finished
+        ' load may report -1, or more than the maximum.
         ProgressBar1.Maximum = e.MaximumProgress
-        ProgressBar1.Value = e.CurrentProgress
+        ProgressBar1.Value = Math.Max(ProgressBar1.Minimum, Math.Min(e.CurrentProgress, ProgressBar1.Maximum))
     End Sub
 
     ''' <summary>
-    ''' Shared by all browsers. It writes the title and URL of the selected tab, not of the browser
-    ''' that raised the event.
+    ''' Shared by all browsers. It writes the title of the browser that raised the event to that
+    ''' browser's tab, and its URL to the address box only when that tab is the selected one.
     ''' </summary>
     Private Sub Done(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         ' Controls(0) is the WebBrowser because each page is given only that one control.
-        TabControl1.SelectedTab.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentTitle
-        Textbox1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString
+        CType(sender, WebBrowser).Parent.Text = CType(sender, WebBrowser).DocumentTitle
+        If sender Is TabControl1.SelectedTab.Controls(0) Then Textbox1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString
     End Sub
    
     ''' <summary>
@@ -170,7 +171,10 @@ Option Strict Off
         ' The last remaining tab is never removed, so SelectedTab and Controls(0) always have a
         ' page to use.
         If TabControl1.TabPages.Count <> 1 Then
+            Dim RemovedPage As TabPage = TabControl1.SelectedTab
             TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
+            ' Disposing the page disposes its browser as well.
+            RemovedPage.Dispose()
             ' Selection moves to the last tab, not to the removed tab's neighbour.
             TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
             ' Keeps int equal to TabPages.Count after a removal.
@@ -199,7 +203,9 @@ Option Strict Off
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         If TabControl1.TabPages.Count <> 1 Then
+            Dim RemovedPage As TabPage = TabControl1.SelectedTab
             TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
+            RemovedPage.Dispose()
             TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
             int = int - 1
         End If

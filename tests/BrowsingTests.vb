@@ -23,6 +23,13 @@
         Assert.AreEqual(Home & "webnav2home.html", form.Textbox1.Text)
         Assert.Greater(form.ProgressBar1.Maximum, 0)
         Assert.AreEqual(form.ProgressBar1.Maximum, form.ProgressBar1.Value)
+
+        ' A browser may report -1 when a load finishes, or more than the maximum.
+        Dim progress As Reflection.MethodInfo = GetType(WebBrowser).GetMethod("OnProgressChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        progress.Invoke(Browser(form), {New WebBrowserProgressChangedEventArgs(-1, 100)})
+        Assert.AreEqual(0, form.ProgressBar1.Value)
+        progress.Invoke(Browser(form), {New WebBrowserProgressChangedEventArgs(150, 100)})
+        Assert.AreEqual(100, form.ProgressBar1.Value)
     End Sub
 
     <Test()> Public Sub GoButtonAddsTheAddressToTheHistoryAndEnterDoesNot()
