@@ -74,11 +74,12 @@ Option Strict Off
 
     Private Sub WebBrowser1_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
         ProgressBar1.Maximum = e.MaximumProgress
-        ProgressBar1.Value = e.CurrentProgress
+        ProgressBar1.Value = Math.Max(ProgressBar1.Minimum, Math.Min(e.CurrentProgress, ProgressBar1.Maximum))
 
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        My.Settings.Save()
         End
     End Sub
 
@@ -285,9 +286,11 @@ Option Strict Off
     End Sub
 
     ''' <summary>
-    ''' End stops the process at once. FormClosing and FormClosed are not raised.
+    ''' End stops the process at once. FormClosing and FormClosed are not raised, and settings are
+    ''' not saved on exit, so they are saved first.
     ''' </summary>
     Private Sub ExitWebNavToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitWebNavToolStripMenuItem.Click
+        My.Settings.Save()
         End
 
     End Sub
