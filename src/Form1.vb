@@ -31,7 +31,7 @@ Option Strict Off
     Private Sub Done(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         ' Controls(0) is the WebBrowser because each page is given only that one control.
         CType(sender, WebBrowser).Parent.Text = CType(sender, WebBrowser).DocumentTitle
-        If sender Is TabControl1.SelectedTab.Controls(0) Then Textbox1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString
+        If sender Is TabControl1.SelectedTab.Controls(0) Then Textbox1.Text = CType(sender, WebBrowser).Url.ToString
     End Sub
    
     ''' <summary>
