@@ -9,7 +9,7 @@ Option Strict Off
     ''' Number of tab pages. Every add handler passes it to SelectTab before incrementing it, so it
     ''' must always equal TabPages.Count or the wrong page gets the new browser.
     ''' </summary>
-    Dim int As Integer = 0
+    Dim tabCount As Integer = 0
 
   
 
@@ -36,7 +36,7 @@ Option Strict Off
    
     ''' <summary>
     ''' Opens the first tab when the form loads. The TabControl starts with no pages, so this call
-    ''' leaves int at 1.
+    ''' leaves tabCount at 1.
     ''' </summary>
     Private Sub Loading(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim WebBrowser2 As New WebBrowser
@@ -48,8 +48,8 @@ Option Strict Off
         TabControl1.SelectedTab.Controls.Add(WebBrowser2)
         AddHandler WebBrowser2.ProgressChanged, AddressOf Loading
         AddHandler WebBrowser2.DocumentCompleted, AddressOf Done
-        ' This keeps int equal to the page count, here 1, so the next add selects index 1.
-        int = int + 1
+        ' This keeps tabCount equal to the page count, here 1, so the next add selects index 1.
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/webnav2home.html")
     End Sub
 
@@ -137,9 +137,9 @@ Option Strict Off
         ' Same new-tab steps as the load handler, ending on a different start page.
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        ' Before the increment, int is the index of the page just added. For example, with 2 pages
-        ' before the add, the new page is at index 2 and int is 2.
-        TabControl1.SelectTab(int)
+        ' Before the increment, tabCount is the index of the page just added. For example, with 2
+        ' pages before the add, the new page is at index 2 and tabCount is 2.
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
@@ -148,7 +148,7 @@ Option Strict Off
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
         ' This must follow SelectTab. Incrementing first would select one past the last page.
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.weather.com")
 
     End Sub
@@ -156,14 +156,14 @@ Option Strict Off
     Private Sub AddTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTabToolStripMenuItem.Click
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/webnav2tabs.html")
 
     End Sub
@@ -178,8 +178,8 @@ Option Strict Off
             RemovedPage.Dispose()
             ' Selection moves to the last tab, not to the removed tab's neighbour.
             TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
-            ' Keeps int equal to TabPages.Count after a removal.
-            int = int - 1
+            ' Keeps tabCount equal to TabPages.Count after a removal.
+            tabCount = tabCount - 1
         End If
 
       
@@ -190,14 +190,14 @@ Option Strict Off
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/webnav2tabs.html")
 
     End Sub
@@ -208,7 +208,7 @@ Option Strict Off
             TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
             RemovedPage.Dispose()
             TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
-            int = int - 1
+            tabCount = tabCount - 1
         End If
 
     End Sub
@@ -226,14 +226,14 @@ Option Strict Off
         ' Adding a favourite also opens a confirmation page in a new tab.
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/bookmarksaved.html")
     End Sub
 
@@ -251,14 +251,14 @@ Option Strict Off
 
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/webnav2email.html")
     End Sub
 
@@ -302,42 +302,42 @@ Option Strict Off
     Private Sub BelledexHomeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BelledexHomeToolStripMenuItem.Click
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/index.html")
     End Sub
 
     Private Sub BelledexMusicToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BelledexMusicToolStripMenuItem.Click
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/music.html")
     End Sub
 
     Private Sub MyBelledexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBelledexToolStripMenuItem.Click
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/mypage.html")
     End Sub
 
@@ -351,14 +351,14 @@ Option Strict Off
 
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/bookmarks.html")
 
     End Sub
@@ -375,14 +375,14 @@ Option Strict Off
     Private Sub GeneralQuestionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GeneralQuestionsToolStripMenuItem.Click
         Dim Webbrowser2 As New WebBrowser
         TabControl1.TabPages.Add("New Page")
-        TabControl1.SelectTab(int)
+        TabControl1.SelectTab(tabCount)
 
         Webbrowser2.Name = ("Webbrowser2")
         Webbrowser2.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(Webbrowser2)
         AddHandler Webbrowser2.ProgressChanged, AddressOf Loading
         AddHandler Webbrowser2.DocumentCompleted, AddressOf Done
-        int = int + 1
+        tabCount = tabCount + 1
         CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.webnav-home.example/webnav2help.html")
 
     End Sub
