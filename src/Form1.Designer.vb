@@ -50,7 +50,7 @@ Partial Class Form1
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip3 = New System.Windows.Forms.MenuStrip()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
-        Me.Textbox1 = New System.Windows.Forms.ComboBox()
+        Me.cbxUrl = New System.Windows.Forms.ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.favList = New System.Windows.Forms.ComboBox()
         Me.Button10 = New System.Windows.Forms.Button()
@@ -249,13 +249,13 @@ Partial Class Form1
         Me.TabControl1.Size = New System.Drawing.Size(982, 424)
         Me.TabControl1.TabIndex = 18
         '
-        'Textbox1
+        'cbxUrl
         '
-        Me.Textbox1.FormattingEnabled = True
-        Me.Textbox1.Location = New System.Drawing.Point(328, 50)
-        Me.Textbox1.Name = "Textbox1"
-        Me.Textbox1.Size = New System.Drawing.Size(350, 21)
-        Me.Textbox1.TabIndex = 19
+        Me.cbxUrl.FormattingEnabled = True
+        Me.cbxUrl.Location = New System.Drawing.Point(328, 50)
+        Me.cbxUrl.Name = "cbxUrl"
+        Me.cbxUrl.Size = New System.Drawing.Size(350, 21)
+        Me.cbxUrl.TabIndex = 19
         '
         'Label1
         '
@@ -379,7 +379,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Textbox1)
+        Me.Controls.Add(Me.cbxUrl)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.Button4)
@@ -420,7 +420,7 @@ Partial Class Form1
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents Textbox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxUrl As System.Windows.Forms.ComboBox
     Friend WithEvents AddTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DeleteTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button8 As System.Windows.Forms.Button

@@ -31,7 +31,7 @@ Option Strict Off
     Private Sub Done(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         ' Controls(0) is the WebBrowser because each page is given only that one control.
         CType(sender, WebBrowser).Parent.Text = CType(sender, WebBrowser).DocumentTitle
-        If sender Is TabControl1.SelectedTab.Controls(0) Then Textbox1.Text = CType(sender, WebBrowser).Url.ToString
+        If sender Is TabControl1.SelectedTab.Controls(0) Then cbxUrl.Text = CType(sender, WebBrowser).Url.ToString
     End Sub
    
     ''' <summary>
@@ -56,8 +56,8 @@ Option Strict Off
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Each click appends the typed text to the history, so a repeated address appears more
         ' than once.
-        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(Textbox1.Text)
-        Textbox1.Items.Add(Textbox1.Text)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(cbxUrl.Text)
+        cbxUrl.Items.Add(cbxUrl.Text)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -363,12 +363,12 @@ Option Strict Off
 
     End Sub
 
-    Private Sub cbxUrl_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Textbox1.KeyDown
+    Private Sub cbxUrl_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbxUrl.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Stops the Enter keystroke from reaching the combo box after navigation starts.
             ' Unlike Button3, Enter does not add the address to the history.
             e.SuppressKeyPress = True
-            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(Textbox1.Text)
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(cbxUrl.Text)
         End If
     End Sub
 

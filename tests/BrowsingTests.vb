@@ -13,14 +13,14 @@
     End Sub
 
     Private Sub Visit(ByVal page As String, ByVal title As String)
-        form.Textbox1.Text = Home & page
+        form.cbxUrl.Text = Home & page
         form.Button3.PerformClick()
         Assert.IsTrue(WaitFor(Function() form.TabControl1.SelectedTab.Text = title), page & " did not load")
     End Sub
 
     <Test()> Public Sub StartPageShowsItsTitleAddressAndFullProgress()
         Assert.AreEqual("Belledex Web Navigator Home", form.TabControl1.SelectedTab.Text)
-        Assert.AreEqual(Home & "webnav2home.html", form.Textbox1.Text)
+        Assert.AreEqual(Home & "webnav2home.html", form.cbxUrl.Text)
         Assert.Greater(form.ProgressBar1.Maximum, 0)
         Assert.AreEqual(form.ProgressBar1.Maximum, form.ProgressBar1.Value)
 
@@ -34,22 +34,22 @@
 
     <Test()> Public Sub GoButtonAddsTheAddressToTheHistoryAndEnterDoesNot()
         Visit("music.html", "Belledex Music")
-        Assert.AreEqual(Home & "music.html", form.Textbox1.Text)
-        CollectionAssert.AreEqual({Home & "music.html"}, form.Textbox1.Items)
+        Assert.AreEqual(Home & "music.html", form.cbxUrl.Text)
+        CollectionAssert.AreEqual({Home & "music.html"}, form.cbxUrl.Items)
 
-        form.Textbox1.Text = Home & "mypage.html"
+        form.cbxUrl.Text = Home & "mypage.html"
         Dim keyDown As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        keyDown.Invoke(form.Textbox1, {New KeyEventArgs(Keys.Enter)})
+        keyDown.Invoke(form.cbxUrl, {New KeyEventArgs(Keys.Enter)})
         Assert.IsTrue(WaitFor(Function() form.TabControl1.SelectedTab.Text = "myBelledex"))
-        CollectionAssert.AreEqual({Home & "music.html"}, form.Textbox1.Items)
+        CollectionAssert.AreEqual({Home & "music.html"}, form.cbxUrl.Items)
     End Sub
 
     <Test()> Public Sub BackAndForwardWalkTheHistory()
         Visit("music.html", "Belledex Music")
         form.Button1.PerformClick()
-        Assert.IsTrue(WaitFor(Function() form.Textbox1.Text = Home & "webnav2home.html"))
+        Assert.IsTrue(WaitFor(Function() form.cbxUrl.Text = Home & "webnav2home.html"))
         form.Button2.PerformClick()
-        Assert.IsTrue(WaitFor(Function() form.Textbox1.Text = Home & "music.html"))
+        Assert.IsTrue(WaitFor(Function() form.cbxUrl.Text = Home & "music.html"))
     End Sub
 
     <Test()> Public Sub RefreshCompletesThePageAgain()
@@ -57,11 +57,11 @@
         AddHandler Browser(form).DocumentCompleted, Sub() completed += 1
         form.Button7.PerformClick()
         Assert.IsTrue(WaitFor(Function() completed = 1))
-        Assert.AreEqual(Home & "webnav2home.html", form.Textbox1.Text)
+        Assert.AreEqual(Home & "webnav2home.html", form.cbxUrl.Text)
     End Sub
 
     <Test()> Public Sub StopRightAfterANavigationKeepsTheLoadedPage()
-        form.Textbox1.Text = Home & "music.html"
+        form.cbxUrl.Text = Home & "music.html"
         form.Button3.PerformClick()
         form.Button6.PerformClick()
         WaitFor(Function() False)
@@ -73,7 +73,7 @@
         form.Button8.PerformClick()
         Assert.AreEqual(2, form.TabControl1.TabPages.Count)
         Assert.AreEqual(1, form.TabControl1.SelectedIndex)
-        Assert.IsTrue(WaitFor(Function() form.Textbox1.Text = Home & "webnav2tabs.html"))
+        Assert.IsTrue(WaitFor(Function() form.cbxUrl.Text = Home & "webnav2tabs.html"))
         Assert.AreEqual("New Tab", form.TabControl1.SelectedTab.Text)
 
         form.Button9.PerformClick()
@@ -86,7 +86,7 @@
         form.Button5.PerformClick()
         CollectionAssert.AreEqual({Home & "webnav2home.html"}, form.favList.Items)
         CollectionAssert.AreEqual({Home & "webnav2home.html"}, Global.Belledex.My.Settings.favList)
-        Assert.IsTrue(WaitFor(Function() form.Textbox1.Text = Home & "bookmarksaved.html"))
+        Assert.IsTrue(WaitFor(Function() form.cbxUrl.Text = Home & "bookmarksaved.html"))
         Assert.AreEqual(1, form.TabControl1.SelectedIndex)
 
         form.TabControl1.SelectTab(0)
@@ -110,7 +110,7 @@
         form.Button4.PerformClick()
         Assert.AreEqual(2, form.TabControl1.TabPages.Count)
         Assert.IsTrue(WaitFor(Function() form.TabControl1.SelectedTab.Text = "Weather"))
-        Assert.AreEqual("http://www.weather.com/", form.Textbox1.Text)
+        Assert.AreEqual("http://www.weather.com/", form.cbxUrl.Text)
     End Sub
 
 End Class

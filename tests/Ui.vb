@@ -17,7 +17,7 @@ Friend Module Ui
     Friend Function OpenWindow() As Form1
         Dim form As Form1 = Global.Belledex.My.MyProject.Forms.Form1
         form.Show()
-        Assert.IsTrue(WaitFor(Function() form.Textbox1.Text = Home & "webnav2home.html"), "the start page did not load")
+        Assert.IsTrue(WaitFor(Function() form.cbxUrl.Text = Home & "webnav2home.html"), "the start page did not load")
         Return form
     End Function
 
